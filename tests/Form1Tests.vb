@@ -1,20 +1,114 @@
 ''' <summary>
-''' The jobs of Form1, driven through its own controls and handlers.
+''' The jobs of Form1, driven through its own buttons, grid and event handlers. A timer answers
+''' InputBox with the queued answers and closes MsgBox, keeping its text.
 ''' </summary>
 Public Class Form1Tests
+    Implements IDisposable
+
+    Private ReadOnly form As New wspolczynnik_janusowy.Form1()
+    Private ReadOnly answers As New Queue(Of String)
+    Private ReadOnly messages As New List(Of String)
+    Private WithEvents dialogs As New Timer With {.Interval = 20}
+
+    Public Sub New()
+        form.Show()
+        dialogs.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        dialogs.Dispose()
+        form.Dispose()
+    End Sub
+
+    Private Sub dialogs_Tick(sender As Object, e As EventArgs) Handles dialogs.Tick
+        For Each dialog In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form AndAlso f.Visible).ToList()
+            Dim box = dialog.Controls.OfType(Of TextBox)().FirstOrDefault()
+            If box IsNot Nothing Then
+                box.Text = answers.Dequeue()
+            Else
+                messages.Add(dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog))
+            End If
+            dialog.DialogResult = DialogResult.OK
+        Next
+    End Sub
+
+    Private Sub Oblicz(ParamArray given() As String)
+        Array.ForEach(given, AddressOf answers.Enqueue)
+        form.Button1.PerformClick()
+    End Sub
+
+    Private Sub FillGrid(ParamArray rows()() As String)
+        For Each row In rows
+            form.DataGridView1.Rows.Add(row)
+        Next
+    End Sub
+
+    Private Sub FillSixRows()
+        FillGrid({"10", "11"}, {"12", "12.5"}, {"11", "13"}, {"13", "12"}, {"14", "15"}, {"15", "17"})
+    End Sub
+
+    Private Function Column(index As Integer) As Object()
+        Return form.DataGridView1.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(index).Value).ToArray()
+    End Function
 
     <Fact>
     Public Sub StartShowsLegendLabel10AndPictures()
-        Using form As New wspolczynnik_janusowy.Form1()
-            form.Show()
-            Assert.Equal("Program oblicza współczynnik Janusowy", form.Text)
-            Assert.Equal(Color.Aqua, form.TextBox1.BackColor)
-            Assert.Equal(Color.GreenYellow, form.TextBox2.BackColor)
-            Assert.Equal(Color.LightYellow, form.TextBox3.BackColor)
-            Assert.Equal(Color.LightSkyBlue, form.TextBox4.BackColor)
-            Assert.Contains("Współczynnik Janusowy", form.Label10.Text)
-            Assert.NotNull(form.PictureBox1.Image)
-            Assert.NotNull(form.PictureBox2.Image)
-        End Using
+        Assert.Equal("Program oblicza współczynnik Janusowy", form.Text)
+        Assert.Equal(Color.Aqua, form.TextBox1.BackColor)
+        Assert.Equal(Color.GreenYellow, form.TextBox2.BackColor)
+        Assert.Equal(Color.LightYellow, form.TextBox3.BackColor)
+        Assert.Equal(Color.LightSkyBlue, form.TextBox4.BackColor)
+        Assert.Contains("Współczynnik Janusowy", form.Label10.Text)
+        Assert.NotNull(form.PictureBox1.Image)
+        Assert.NotNull(form.PictureBox2.Image)
+    End Sub
+
+    <Fact>
+    Public Sub ObliczWritesErrorsSampleMeanAndRatios()
+        FillSixRows()
+        Oblicz("2")
+        Assert.Equal("(yt-y*t)^2", form.DataGridView1.Columns(2).Name)
+        Assert.Equal("Współczynnik Janusowy", form.DataGridView1.Columns(3).Name)
+        Assert.Equal(New Object() {1.0, 0.25, 4.0, 1.0, 1.0, 4.0}, Column(2))
+        Assert.Equal("1.5625", form.Label4.Text)
+        Assert.Equal("4", form.Label6.Text)
+        Assert.Equal("2", form.Label7.Text)
+        Assert.Equal(New Object() {Nothing, Nothing, Nothing, Nothing, 0.64, 1.6}, Column(3))
+        Assert.Equal(Color.Green, form.DataGridView1.Rows(4).Cells(3).Style.BackColor)
+        Assert.Equal(Color.Red, form.DataGridView1.Rows(5).Cells(3).Style.BackColor)
+        Assert.Contains(" 1 miejscach", Assert.Single(messages))
+    End Sub
+
+    <Fact>
+    Public Sub ObliczCountsRowsWithoutDaneAsExAnteAndClearsOldResults()
+        FillSixRows()
+        FillGrid({"", "16"})
+        Oblicz("2")
+        Assert.Equal(New Object() {Nothing, Nothing, Nothing, Nothing, 0.64, 1.6, Nothing}, Column(3))
+        Assert.Equal(Color.LightYellow, form.DataGridView1.Rows(6).Cells(1).Style.BackColor)
+        Oblicz("1")
+        Assert.Equal(4, form.DataGridView1.ColumnCount)
+        Assert.Equal("5", form.Label6.Text)
+        Assert.Equal(New Object() {Nothing, Nothing, Nothing, Nothing, Nothing, 2.7586, Nothing}, Column(3))
+        Assert.Equal(Color.White, form.DataGridView1.Rows(4).Cells(3).Style.BackColor)
+    End Sub
+
+    <Fact>
+    Public Sub ObliczRejectsZeroAndNonNumericTestLengths()
+        FillSixRows()
+        Oblicz("0")
+        Oblicz("abc")
+        Assert.Equal(2, messages.Count)
+        Assert.All(messages, Sub(m) Assert.StartsWith("Nie można obliczać", m))
+        Assert.Equal(2, form.DataGridView1.ColumnCount)
+    End Sub
+
+    <Fact>
+    Public Sub ZerujEmptiesTheGridAndBringsBackTheNewRow()
+        FillSixRows()
+        Oblicz("2")
+        form.Button2.PerformClick()
+        Assert.Equal(0, Column(0).Length)
+        Assert.True(form.DataGridView1.Rows(0).IsNewRow)
     End Sub
 End Class
