@@ -16,7 +16,6 @@ Public Class Form1
                 DataGridView1.Rows.Item(i).Cells(2).Value = Nothing
                 DataGridView1.Rows.Item(i).Cells(3).Value = Nothing
             Next
-            DataGridView1.Rows.RemoveAt(DataGridView1.Rows.Count - 2)
         Else
             DataGridView1.Rows.Clear()
         End If
@@ -38,7 +37,9 @@ Public Class Form1
             MsgBox("Nie można obliczać współczynnika Janusowego dla okresu testowania równego bądź mniejszego od 0.")
         Else
             ' With the placeholder new row gone, Rows.Count counts only data rows. Both window
-            ' bounds below depend on that.
+            ' bounds below depend on that. Leaving no current cell in the new row keeps Mono from
+            ' turning the last data row into the new row when Zeruj turns it back on.
+            DataGridView1.CurrentCell = Nothing
             DataGridView1.AllowUserToAddRows = False
             ' On the first run this adds the read-only result columns. Later runs take the Else
             ' branch and clear old results and the ratio colour.

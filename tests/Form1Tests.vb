@@ -111,4 +111,18 @@ Public Class Form1Tests
         Assert.Equal(0, Column(0).Length)
         Assert.True(form.DataGridView1.Rows(0).IsNewRow)
     End Sub
+
+    <Fact>
+    Public Sub ZerujWithZachowajDaneKeepsAllActualValues()
+        FillSixRows()
+        form.DataGridView1.CurrentCell = form.DataGridView1.Rows(6).Cells(0)
+        Oblicz("2")
+        form.CheckBox1.Checked = True
+        form.Button2.PerformClick()
+        Assert.Equal(New Object() {"10", "12", "11", "13", "14", "15"}, Column(0))
+        For index = 1 To 3
+            Assert.All(Column(index), Sub(value) Assert.Null(value))
+        Next
+        Assert.True(form.DataGridView1.Rows(6).IsNewRow)
+    End Sub
 End Class
