@@ -32,9 +32,43 @@ Public Class Form1Tests
         Next
     End Sub
 
-    Private Sub Oblicz(ParamArray given() As String)
+    Private Sub Answer(ParamArray given() As String)
         Array.ForEach(given, AddressOf answers.Enqueue)
+    End Sub
+
+    Private Sub Oblicz(ParamArray given() As String)
+        Answer(given)
         form.Button1.PerformClick()
+    End Sub
+
+    ' Raises one of the grid's events the way a mouse or a drag would.
+    Private Sub Raise(method As String, args As EventArgs)
+        GetType(DataGridView).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form.DataGridView1, {args})
+    End Sub
+
+    ' Right-clicks the grid and clicks the item of the menu that opens.
+    Private Sub ChooseFromMenu(text As String)
+        Raise("OnMouseUp", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+        Dim shown = CType(GetType(ToolStripManager).GetField("toolstrips", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), List(Of WeakReference))
+        Dim menu = shown.Select(Function(w) TryCast(w.Target, ContextMenuStrip)).Last(Function(m) m IsNot Nothing AndAlso m.Visible)
+        menu.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = text).PerformClick()
+        menu.Close()
+    End Sub
+
+    ' Puts text in through put: both columns split on a tab after an answer outside 0 to 2, then
+    ' column 0, then column 1 with an indent of 2. first holds the answers asked before the column.
+    Private Sub PutsTextIntoTheChosenColumns(put As Action(Of String), ParamArray first() As String)
+        Answer(first) : Answer("5", "2")
+        put("10" & vbTab & "11" & Environment.NewLine & "12" & vbTab & "12.5")
+        Assert.Equal(New Object() {"10", "12"}, Column(0))
+        Assert.Equal(New Object() {"11", "12.5"}, Column(1))
+        Answer(first) : Answer("0")
+        put("1" & Environment.NewLine & "3")
+        Answer(first) : Answer("1", "2")
+        put("13" & Environment.NewLine & "14")
+        Assert.Equal(New Object() {"1", "3", Nothing, Nothing}, Column(0))
+        Assert.Equal(New Object() {"11", "12.5", "13", "14"}, Column(1))
+        Assert.Empty(answers)
     End Sub
 
     Private Sub FillGrid(ParamArray rows()() As String)
@@ -124,5 +158,39 @@ Public Class Form1Tests
             Assert.All(Column(index), Sub(value) Assert.Null(value))
         Next
         Assert.True(form.DataGridView1.Rows(6).IsNewRow)
+    End Sub
+
+    <Fact>
+    Public Sub WklejPutsTheClipboardIntoTheChosenColumns()
+        PutsTextIntoTheChosenColumns(Sub(text)
+                                         Clipboard.SetText(text)
+                                         ChooseFromMenu("Wklej")
+                                     End Sub, "")
+    End Sub
+
+    <Fact>
+    Public Sub DroppedTextGoesIntoTheChosenColumns()
+        PutsTextIntoTheChosenColumns(Sub(text) Raise("OnDragDrop", New DragEventArgs(New DataObject(DataFormats.Text, text), 0, 5, 5, DragDropEffects.Copy, DragDropEffects.Copy)))
+    End Sub
+
+    <Fact>
+    Public Sub DragEnterAcceptsTextOnly()
+        Dim text As New DragEventArgs(New DataObject(DataFormats.Text, "10"), 0, 5, 5, DragDropEffects.All, DragDropEffects.None)
+        Dim picture As New DragEventArgs(New DataObject(DataFormats.Bitmap, New Bitmap(1, 1)), 0, 5, 5, DragDropEffects.All, DragDropEffects.Copy)
+        Raise("OnDragEnter", text)
+        Raise("OnDragEnter", picture)
+        Assert.Equal(DragDropEffects.Copy, text.Effect)
+        Assert.Equal(DragDropEffects.None, picture.Effect)
+    End Sub
+
+    <Fact>
+    Public Sub KopiujPutsTheSelectedCellsOnTheClipboard()
+        FillGrid({"10", "11"}, {"12", "12.5"})
+        Clipboard.Clear()
+        form.DataGridView1.ClearSelection()
+        form.DataGridView1.Rows(1).Cells(0).Selected = True
+        form.DataGridView1.Rows(1).Cells(1).Selected = True
+        ChooseFromMenu("Kopiuj")
+        Assert.Equal("12" & vbTab & "12.5", Clipboard.GetText().TrimEnd())
     End Sub
 End Class
