@@ -5,6 +5,7 @@
 Public Class Form1
 
     Dim wciecie As String
+    Dim buttonmenu As ContextMenuStrip
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         ' Button1_Click turns off the new row; turning it back on lets the user type data again
         ' after a reset.
@@ -13,8 +14,11 @@ Public Class Form1
         If CheckBox1.Checked = True Then
             For i = 0 To DataGridView1.Rows.Count - 1 Step +1
                 DataGridView1.Rows.Item(i).Cells(1).Value = Nothing
-                DataGridView1.Rows.Item(i).Cells(2).Value = Nothing
-                DataGridView1.Rows.Item(i).Cells(3).Value = Nothing
+                ' The result columns exist only after the first Oblicz.
+                If DataGridView1.ColumnCount > 2 Then
+                    DataGridView1.Rows.Item(i).Cells(2).Value = Nothing
+                    DataGridView1.Rows.Item(i).Cells(3).Value = Nothing
+                End If
             Next
         Else
             DataGridView1.Rows.Clear()
@@ -90,6 +94,11 @@ Public Class Form1
                 t += 1
                 DataGridView1.Rows.Item(k).Cells(2).Style.BackColor = Color.Aqua
             Next
+            ' With no complete row before the test window there is no sample mean to divide by.
+            If t = 0 Then
+                MsgBox("Nie można obliczać współczynnika Janusowego bez okresu próby.")
+                Exit Sub
+            End If
             suma = suma / t
 
             Label4.Text = suma
@@ -220,9 +229,10 @@ Public Class Form1
                                 Dim separator2 As String
                                 separator2 = vbTab
                                 Dim dwiekolumny() As String
-                                ' Each non-empty line needs a tab. The first field goes to Dane,
-                                ' the second to Prognozy, and any further fields are dropped.
+                                ' The first field goes to Dane, the second to Prognozy, and any
+                                ' further fields are dropped. A line without a tab empties Prognozy.
                                 dwiekolumny = lista(p).Split(New String() {separator2}, StringSplitOptions.None)
+                                ReDim Preserve dwiekolumny(1)
                                 If (DataGridView1.Rows.Count - 2 < p) Then
                                     DataGridView1.Rows.Add()
                                     DataGridView1.Rows.Item(p).Cells(0).Value = dwiekolumny(0)
@@ -251,7 +261,9 @@ Public Class Form1
 
     Private Sub DataGridView1_MouseUp(sender As Object, e As MouseEventArgs) Handles DataGridView1.MouseUp
         If (e.Button = MouseButtons.Right) Then
-            Dim buttonmenu As New ContextMenuStrip()
+            ' Each right-click makes a new menu; the one shown before is closed by then.
+            If buttonmenu IsNot Nothing Then buttonmenu.Dispose()
+            buttonmenu = New ContextMenuStrip()
             Dim itemPaste As ToolStripItem
             itemPaste = buttonmenu.Items.Add("Wklej")
             itemPaste.Tag = 1
@@ -336,6 +348,7 @@ Public Class Form1
                                             separator2 = vbTab
                                             Dim dwiekolumny() As String
                                             dwiekolumny = lista3(p).Split(New String() {separator2}, StringSplitOptions.None)
+                                            ReDim Preserve dwiekolumny(1)
                                             If (DataGridView1.Rows.Count - 2 < p) Then
                                                 DataGridView1.Rows.Add()
                                                 DataGridView1.Rows.Item(p).Cells(0).Value = dwiekolumny(0)
@@ -443,6 +456,7 @@ Public Class Form1
                                                 separator2 = vbTab
                                                 Dim dwiekolumny() As String
                                                 dwiekolumny = lista3(p).Split(New String() {separator2}, StringSplitOptions.None)
+                                                ReDim Preserve dwiekolumny(1)
                                                 If (DataGridView1.Rows.Count - 2 < p) Then
                                                     DataGridView1.Rows.Add()
                                                     DataGridView1.Rows.Item(p).Cells(0).Value = dwiekolumny(0)

@@ -55,18 +55,19 @@ Public Class Form1Tests
         menu.Close()
     End Sub
 
-    ' Puts text in through put: both columns split on a tab after an answer outside 0 to 2, then
-    ' column 0, then column 1 with an indent of 2. first holds the answers asked before the column.
+    ' Puts text in through put: both columns split on a tab after an answer outside 0 to 2 (a line
+    ' without a tab fills Dane only), then column 0, then column 1 with an indent of 2. first holds
+    ' the answers asked before the column.
     Private Sub PutsTextIntoTheChosenColumns(put As Action(Of String), ParamArray first() As String)
         Answer(first) : Answer("5", "2")
-        put("10" & vbTab & "11" & Environment.NewLine & "12" & vbTab & "12.5")
-        Assert.Equal(New Object() {"10", "12"}, Column(0))
-        Assert.Equal(New Object() {"11", "12.5"}, Column(1))
+        put("10" & vbTab & "11" & Environment.NewLine & "12" & vbTab & "12.5" & Environment.NewLine & "9")
+        Assert.Equal(New Object() {"10", "12", "9"}, Column(0))
+        Assert.Equal(New Object() {"11", "12.5", Nothing}, Column(1))
         Answer(first) : Answer("0")
         put("1" & Environment.NewLine & "3")
         Answer(first) : Answer("1", "2")
         put("13" & Environment.NewLine & "14")
-        Assert.Equal(New Object() {"1", "3", Nothing, Nothing}, Column(0))
+        Assert.Equal(New Object() {"1", "3", "9", Nothing}, Column(0))
         Assert.Equal(New Object() {"11", "12.5", "13", "14"}, Column(1))
         Assert.Empty(answers)
     End Sub
@@ -128,13 +129,15 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub ObliczRejectsZeroAndNonNumericTestLengths()
+    Public Sub ObliczRejectsZeroNonNumericAndTestLengthsThatLeaveNoSample()
         FillSixRows()
         Oblicz("0")
         Oblicz("abc")
-        Assert.Equal(2, messages.Count)
-        Assert.All(messages, Sub(m) Assert.StartsWith("Nie można obliczać", m))
         Assert.Equal(2, form.DataGridView1.ColumnCount)
+        Oblicz("7")
+        Assert.Equal(3, messages.Count)
+        Assert.All(messages, Sub(m) Assert.StartsWith("Nie można obliczać", m))
+        Assert.All(Column(3), Sub(value) Assert.Null(value))
     End Sub
 
     <Fact>
@@ -148,10 +151,15 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ZerujWithZachowajDaneKeepsAllActualValues()
+        FillGrid({"9", "10"})
+        form.CheckBox1.Checked = True
+        form.Button2.PerformClick()
+        Assert.Equal(New Object() {"9"}, Column(0))
+        Assert.Equal(New Object() {Nothing}, Column(1))
+        form.DataGridView1.Rows.Clear()
         FillSixRows()
         form.DataGridView1.CurrentCell = form.DataGridView1.Rows(6).Cells(0)
         Oblicz("2")
-        form.CheckBox1.Checked = True
         form.Button2.PerformClick()
         Assert.Equal(New Object() {"10", "12", "11", "13", "14", "15"}, Column(0))
         For index = 1 To 3
