@@ -4,7 +4,6 @@
 ''' </summary>
 Public Class Form1
 
-    Dim wciecie As String
     Dim buttonmenu As ContextMenuStrip
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         ' Button1_Click turns off the new row; turning it back on lets the user type data again
@@ -153,7 +152,6 @@ Public Class Form1
 
 
     Private Sub DataGridView1_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles DataGridView1.DragEnter
-        Dim formats() As String = e.Data.GetFormats
         ' Only text drops are accepted, as a copy, because DragDrop reads the "Text" format.
         If e.Data.GetDataPresent("Text") Then
             e.Effect = DragDropEffects.Copy
@@ -179,7 +177,6 @@ Public Class Form1
 
             If IsNumeric(kolumna) Then
                 If (kolumna <> "" And kolumna >= 0 And kolumna <= 2) Then
-                    Dim lista1 As New List(Of Double)
                     If (kolumna = 0) Then
                         Dim indeks As Integer
                         indeks = Convert.ToInt32(kolumna)
@@ -303,7 +300,6 @@ Public Class Form1
 
                         If IsNumeric(kolumna) Then
                             If (kolumna <> "" And kolumna >= 0 And kolumna <= 2) Then
-                                Dim lista1 As New List(Of Double)
                                 If (kolumna = 0) Then
                                     Dim indeks As Integer
                                     indeks = Convert.ToInt32(kolumna)
@@ -411,7 +407,6 @@ Public Class Form1
 
                             If IsNumeric(kolumna) Then
                                 If (kolumna <> "" And kolumna >= 0 And kolumna <= 2) Then
-                                    Dim lista1 As New List(Of Double)
                                     If (kolumna = 0) Then
                                         Dim indeks As Integer
                                         indeks = Convert.ToInt32(kolumna)
